@@ -11,6 +11,8 @@ Public Class classConfig
     Private _to As String
     Private _cc As String
     Private _bcc As String
+    Private _sleep As String
+    Private _wake As String
 
 
     ''' <summary>
@@ -80,6 +82,24 @@ Public Class classConfig
         End Get
         Set(ByVal Value As String)
             _bcc = Value
+        End Set
+    End Property
+
+    Public Property Sleep() As String
+        Get
+            Return _sleep
+        End Get
+        Set(ByVal Value As String)
+            _sleep = Value
+        End Set
+    End Property
+
+    Public Property Wake() As String
+        Get
+            Return _wake
+        End Get
+        Set(ByVal Value As String)
+            _wake = Value
         End Set
     End Property
 

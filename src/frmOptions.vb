@@ -15,6 +15,8 @@ Public Class frmOptions
             toTextBox.Text = frmSysAlive.toAddress
             ccTextBox.Text = frmSysAlive.ccAddress
             bccTextBox.Text = frmSysAlive.bccAddress
+            sleepTextBox.Text = frmSysAlive.sleepTimeString
+            wakeTextBox.Text = frmSysAlive.wakeTimeString
     End Sub
 
     Private Sub saveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles saveButton.Click
@@ -35,6 +37,8 @@ Public Class frmOptions
                 .ToAddress = toTextBox.Text
                 .CC = ccTextBox.Text
                 .BCC = bccTextBox.Text
+                .Sleep = sleepTextBox.Text
+                .Wake = wakeTextBox.Text
             End With
 
             ' The serializer is built from the runtime type of c.
@@ -45,8 +49,8 @@ Public Class frmOptions
             x.Serialize(writer, c)
             writer.Close()
 
-        Catch ex As FormatException
-            Dim FmtEx As FormatException
+        Catch ex As InvalidCastException
+            Dim FmtEx As InvalidCastException
             FmtEx = ex
             MessageBox.Show("Ping Time out & Timer Interval must be numeric.  Please check your entries.", "OOPS!", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Catch ex As Exception

@@ -8,6 +8,8 @@ Public Class frmSysAlive
     Public Shared toAddress As String
     Public Shared ccAddress As String
     Public Shared bccAddress As String
+    Public Shared sleepTimeString As String
+    Public Shared wakeTimeString As String
     Public ReadOnly settingsFile As String = "settings.xml"
     Public ReadOnly hostsFile As String = "hosts.txt"
     Private deadPingCountInteger() As Integer = {}
@@ -45,9 +47,9 @@ Public Class frmSysAlive
                     ' dead mail has been sent or held back for the night.
                     If deadPingCountInteger(counter) > 9 Then
                         ' HHmmss strings compare in clock order, so Or covers the night window
-                        ' 22:30:00 through 05:30:00 across midnight; a recovery then resets the
-                        ' count without mail.
-                        If Format(Now, "HHmmss") >= "223000" Or Format(Now, "HHmmss") <= "053000" Then
+                        ' from the sleep time through the wake time across midnight (22:30:00 to
+                        ' 05:30:00 by default); a recovery then resets the count without mail.
+                        If Format(Now, "HHmmss") >= sleepTimeString Or Format(Now, "HHmmss") <= wakeTimeString Then
                             deadPingCountInteger(counter) = 0
                         Else
                             aliveSendMessage = New classAliveEmail(ipAddress)
@@ -62,7 +64,7 @@ Public Class frmSysAlive
                 ' Only the tenth failure in a row sends mail; from eleven on the count keeps
                 ' rising without another mail.
                 If deadPingCountInteger(counter) = 10 Then
-                    If Format(Now, "HHmmss") >= "223000" Or Format(Now, "HHmmss") <= "053000" Then
+                    If Format(Now, "HHmmss") >= sleepTimeString Or Format(Now, "HHmmss") <= wakeTimeString Then
                         ' Return ends the whole tick, so hosts after this one are not pinged until
                         ' the next tick.
                         Return
@@ -126,6 +128,8 @@ Public Class frmSysAlive
             toAddress = settings.ToAddress
             ccAddress = settings.CC
             bccAddress = settings.BCC
+            sleepTimeString = settings.Sleep
+            wakeTimeString = settings.Wake
             fileSettings.Close()
         Else
             fileSettings = New FileStream(settingsFile, FileMode.CreateNew)
@@ -137,6 +141,19 @@ Public Class frmSysAlive
             toAddress = "admin@localhost"
             ccAddress = ""
             bccAddress = ""
+            sleepTimeString = "223000"
+            wakeTimeString = "053000"
+            With settings
+                .Ping = pingTimeOutInteger
+                .Tick = timeIntervalInteger
+                .SMTP = smtpServerAddress
+                .From = fromAddress
+                .ToAddress = toAddress
+                .CC = ccAddress
+                .BCC = bccAddress
+                .Sleep = sleepTimeString
+                .Wake = wakeTimeString
+            End With
             writer = New StreamWriter(fileSettings)
             xmlSettings.Serialize(writer, settings)
             writer.Close()
