@@ -1,0 +1,47 @@
+Imports SysAlive
+
+Public Class OptionsTests
+
+    <Fact>
+    Sub OkWritesTheTypedValuesAndAppliesThem()
+        Dim main As frmSysAlive = NewMainWindow()
+        main.Show()
+        OpenOptions(main, Sub(f)
+                              f.pingTextBox.Text = "150" : f.timerTextBox.Text = "2000"
+                              f.serverTextBox.Text = "mail.test" : f.fromTextBox.Text = "a@mail.test"
+                              f.toTextBox.Text = "b@mail.test" : f.ccTextBox.Text = "c@mail.test" : f.bccTextBox.Text = "d@mail.test"
+                              f.sleepTextBox.Text = "210000" : f.wakeTextBox.Text = "060000"
+                              f.saveButton.PerformClick()
+                          End Sub)
+        Dim saved As String = File.ReadAllText("settings.xml")
+        For Each v In {"<Ping>150</Ping>", "<Tick>2000</Tick>", "<SMTP>mail.test</SMTP>", "<From>a@mail.test</From>",
+                       "<ToAddress>b@mail.test</ToAddress>", "<CC>c@mail.test</CC>", "<BCC>d@mail.test</BCC>",
+                       "<Sleep>210000</Sleep>", "<Wake>060000</Wake>"}
+            Assert.Contains(v, saved)
+        Next
+        Assert.Equal({150, 2000}, {frmSysAlive.pingTimeOutInteger, frmSysAlive.timeIntervalInteger})
+        Assert.Equal({"mail.test", "a@mail.test", "b@mail.test", "c@mail.test", "d@mail.test", "210000", "060000"},
+                     {frmSysAlive.smtpServerAddress, frmSysAlive.fromAddress, frmSysAlive.toAddress,
+                      frmSysAlive.ccAddress, frmSysAlive.bccAddress, frmSysAlive.sleepTimeString, frmSysAlive.wakeTimeString})
+        main.Close()
+    End Sub
+
+    <Fact>
+    Sub BlankMailFieldOrNonNumericTimeIsRefusedAndNothingIsWritten()
+        Dim main As frmSysAlive = NewMainWindow()
+        main.Show()
+        Dim before As String = File.ReadAllText("settings.xml")
+        Assert.Contains("DOH!", OpenOptions(main, Sub(f)
+                                                      f.fromTextBox.Text = ""
+                                                      f.saveButton.PerformClick()
+                                                      f.quitButton.PerformClick()
+                                                  End Sub))
+        Assert.Contains("OOPS!", OpenOptions(main, Sub(f)
+                                                       f.pingTextBox.Text = "abc"
+                                                       f.saveButton.PerformClick()
+                                                   End Sub))
+        Assert.Equal(before, File.ReadAllText("settings.xml"))
+        main.Close()
+    End Sub
+
+End Class
