@@ -1,11 +1,13 @@
 ' What the tests share: a fresh folder and main window for each test, the answering of the modal
 ' windows that a click opens, and a wait that keeps the main window's timer running.
+Imports SysAlive
+
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Friend Module Harness
 
     ''' <summary>Works in a new empty folder, with a new default instance of the main window, not yet shown.</summary>
-    Function NewMainWindow(ParamArray hosts() As String) As Global.SysAlive.frmSysAlive
+    Function NewMainWindow(ParamArray hosts() As String) As frmSysAlive
         Environment.CurrentDirectory = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
         If hosts.Length > 0 Then File.WriteAllLines("hosts.txt", hosts)
         Global.SysAlive.My.MyProject.Forms.frmSysAlive = Nothing
@@ -14,10 +16,10 @@ Friend Module Harness
 
     ''' <summary>Writes settings.xml as Options would, before the main window loads it.</summary>
     Sub WriteSettings(ping As Integer, tick As Integer, sleep As String, wake As String)
-        Dim c As New Global.SysAlive.classConfig With {.Ping = ping, .Tick = tick, .SMTP = "localhost",
+        Dim c As New classConfig With {.Ping = ping, .Tick = tick, .SMTP = "localhost",
             .From = "admin@localhost", .ToAddress = "admin@localhost", .CC = "", .BCC = "", .Sleep = sleep, .Wake = wake}
         Using w As New StreamWriter("settings.xml")
-            Call New Xml.Serialization.XmlSerializer(GetType(Global.SysAlive.classConfig)).Serialize(w, c)
+            Call New Xml.Serialization.XmlSerializer(GetType(classConfig)).Serialize(w, c)
         End Using
     End Sub
 
@@ -51,9 +53,15 @@ Friend Module Harness
         Return titles
     End Function
 
+    ''' <summary>The settings that frmSysAlive applies: ping timeout, interval, server, From, To, CC, BCC, sleep and wake.</summary>
+    Function AppliedSettings() As String()
+        Return {CStr(frmSysAlive.pingTimeOutInteger), CStr(frmSysAlive.timeIntervalInteger), frmSysAlive.smtpServerAddress, frmSysAlive.fromAddress,
+                frmSysAlive.toAddress, frmSysAlive.ccAddress, frmSysAlive.bccAddress, frmSysAlive.sleepTimeString, frmSysAlive.wakeTimeString}
+    End Function
+
     ''' <summary>Opens File > Options and hands the dialog to answer.</summary>
-    Function OpenOptions(main As Global.SysAlive.frmSysAlive, answer As Action(Of Global.SysAlive.frmOptions)) As List(Of String)
-        Return Dialogs(AddressOf main.OptionsToolStripMenuItem.PerformClick, Sub(f As Global.SysAlive.frmOptions) answer(f))
+    Function OpenOptions(main As frmSysAlive, answer As Action(Of frmOptions)) As List(Of String)
+        Return Dialogs(AddressOf main.OptionsToolStripMenuItem.PerformClick, Sub(f As frmOptions) answer(f))
     End Function
 
     ''' <summary>Lets the message loop run until done is true or the seconds are over.</summary>

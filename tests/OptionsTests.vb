@@ -19,10 +19,7 @@ Public Class OptionsTests
                        "<Sleep>210000</Sleep>", "<Wake>060000</Wake>"}
             Assert.Contains(v, saved)
         Next
-        Assert.Equal({150, 2000}, {frmSysAlive.pingTimeOutInteger, frmSysAlive.timeIntervalInteger})
-        Assert.Equal({"mail.test", "a@mail.test", "b@mail.test", "c@mail.test", "d@mail.test", "210000", "060000"},
-                     {frmSysAlive.smtpServerAddress, frmSysAlive.fromAddress, frmSysAlive.toAddress,
-                      frmSysAlive.ccAddress, frmSysAlive.bccAddress, frmSysAlive.sleepTimeString, frmSysAlive.wakeTimeString})
+        Assert.Equal({"150", "2000", "mail.test", "a@mail.test", "b@mail.test", "c@mail.test", "d@mail.test", "210000", "060000"}, AppliedSettings())
         main.Close()
     End Sub
 

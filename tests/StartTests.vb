@@ -14,10 +14,7 @@ Public Class StartTests
         frmSysAlive.ccAddress = Nothing : frmSysAlive.bccAddress = Nothing
         frmSysAlive.sleepTimeString = Nothing : frmSysAlive.wakeTimeString = Nothing
         main.UpdateSettings()
-        Assert.Equal({300, 30000}, {frmSysAlive.pingTimeOutInteger, frmSysAlive.timeIntervalInteger})
-        Assert.Equal({"localhost", "admin@localhost", "admin@localhost", "", "", "223000", "053000"},
-                     {frmSysAlive.smtpServerAddress, frmSysAlive.fromAddress, frmSysAlive.toAddress,
-                      frmSysAlive.ccAddress, frmSysAlive.bccAddress, frmSysAlive.sleepTimeString, frmSysAlive.wakeTimeString})
+        Assert.Equal({"300", "30000", "localhost", "admin@localhost", "admin@localhost", "", "", "223000", "053000"}, AppliedSettings())
         main.Close()
     End Sub
 
