@@ -41,7 +41,9 @@ Public Class frmAddRemoveHost
             ipListBox.Items.RemoveAt(nametoremove)
         End If
         ipListBox.Refresh()
-        ipListBox.SelectedItem = 0
+        If ipListBox.Items.Count > 0 Then
+            ipListBox.SelectedIndex = 0
+        End If
 
     End Sub
 

@@ -2,6 +2,8 @@ Imports System.Xml.Serialization
 Imports System.IO
 
 Public Class frmOptions
+    Private savedBoolean As Boolean
+
     Private Sub quitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles quitButton.Click
         Me.Close()
     End Sub
@@ -53,14 +55,17 @@ Public Class frmOptions
             Dim FmtEx As InvalidCastException
             FmtEx = ex
             MessageBox.Show("Ping Time out & Timer Interval must be numeric.  Please check your entries.", "OOPS!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         Catch ex As Exception
             Dim GeneralEx As Exception
             GeneralEx = ex
             MessageBox.Show("Error: " & GeneralEx.Message, "General Exception Error")
+            Exit Sub
         End Try
 
-        ' Runs after the Try block, so it is reached whether or not the file was written.
+        ' Reached only when the file was written; after an error the form stays open with the entries.
         frmSysAlive.UpdateSettings()
+        savedBoolean = True
 
         Me.Close()
     End Sub
@@ -68,8 +73,10 @@ Public Class frmOptions
     Private Sub testButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles testButton.Click
         Dim x As New classTestEmail
         ' Saving first writes and applies the values on screen before the test object is built;
-        ' this call also closes the form.
+        ' this call also closes the form. A failed save leaves the form open and sends nothing.
         Call saveButton_Click(sender, e)
-        x = New classTestEmail(1)
+        If savedBoolean Then
+            x = New classTestEmail(1)
+        End If
     End Sub
 End Class

@@ -41,7 +41,12 @@ Public Class frmSysAlive
         For counter = 0 To top
             ipAddress = ipListBox.Items(counter)
             Try
-                pingReply = My.Computer.Network.Ping(ipAddress, pingTimeOutInteger)
+                Try
+                    pingReply = My.Computer.Network.Ping(ipAddress, pingTimeOutInteger)
+                Catch ex As Exception
+                    ' A host that cannot be resolved, or a blank one, counts as a missed ping.
+                    pingReply = False
+                End Try
                 If pingReply Then
                     ' Above 9 means the host had already reached ten failures in a row, so the
                     ' dead mail has been sent or held back for the night.
@@ -65,9 +70,8 @@ Public Class frmSysAlive
                 ' rising without another mail.
                 If deadPingCountInteger(counter) = 10 Then
                     If Format(Now, "HHmmss") >= sleepTimeString Or Format(Now, "HHmmss") <= wakeTimeString Then
-                        ' Return ends the whole tick, so hosts after this one are not pinged until
-                        ' the next tick.
-                        Return
+                        ' No mail at night; the hosts after this one are still pinged.
+                        Continue For
                     End If
                     deadSendMessage = New classDeadEmail(ipAddress)
                 End If
@@ -120,7 +124,11 @@ Public Class frmSysAlive
         Dim writer As TextWriter
         If File.Exists(settingsFile) Then
             fileSettings = New FileStream(settingsFile, FileMode.Open)
-            settings = xmlSettings.Deserialize(fileSettings)
+            Try
+                settings = xmlSettings.Deserialize(fileSettings)
+            Finally
+                fileSettings.Close()
+            End Try
             pingTimeOutInteger = settings.Ping
             timeIntervalInteger = settings.Tick
             smtpServerAddress = settings.SMTP
@@ -130,7 +138,6 @@ Public Class frmSysAlive
             bccAddress = settings.BCC
             sleepTimeString = settings.Sleep
             wakeTimeString = settings.Wake
-            fileSettings.Close()
         Else
             fileSettings = New FileStream(settingsFile, FileMode.CreateNew)
             ' Timeout and interval are in milliseconds.

@@ -33,8 +33,8 @@ Public Class MonitoringTests
         Ip("netns delete sysalive-test")
     End Sub
 
-    Private Shared Function StartMonitoring(sleep As String, wake As String) As frmSysAlive
-        Dim main As frmSysAlive = NewMainWindow(TestHost)
+    Private Shared Function StartMonitoring(sleep As String, wake As String, Optional host As String = TestHost) As frmSysAlive
+        Dim main As frmSysAlive = NewMainWindow(host)
         WriteSettings(100, 200, sleep, wake)
         main.Show()
         main.enableCheckBox.Checked = True
@@ -52,6 +52,16 @@ Public Class MonitoringTests
             HostLink("up")
             Assert.True(WaitFor(Function() server.ReceivedEmailCount = 2, 15))
             Assert.Contains("YES!  " & TestHost & " is responding!", server.ReceivedEmail.Select(Function(m) m.Subject))
+            main.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Sub AHostThatCannotBeResolvedBringsAnAlertToo()
+        Using server As SimpleSmtpServer = SimpleSmtpServer.Start(25)
+            Dim main As frmSysAlive = StartMonitoring("240000", "000000", "nosuchhost.invalid")
+            Assert.True(WaitFor(Function() server.ReceivedEmailCount = 1, 15))
+            Assert.Equal("ALERT!  nosuchhost.invalid is not responding!", server.ReceivedEmail(0).Subject)
             main.Close()
         End Using
     End Sub

@@ -33,10 +33,16 @@ Public Class OptionsTests
                                                       f.saveButton.PerformClick()
                                                       f.quitButton.PerformClick()
                                                   End Sub))
+        Dim keptOpen As Boolean
         Assert.Contains("OOPS!", OpenOptions(main, Sub(f)
                                                        f.pingTextBox.Text = "abc"
                                                        f.saveButton.PerformClick()
+                                                       f.BeginInvoke(Sub()
+                                                                         keptOpen = f.Visible AndAlso f.pingTextBox.Text = "abc"
+                                                                         f.quitButton.PerformClick()
+                                                                     End Sub)
                                                    End Sub))
+        Assert.True(keptOpen, "the entries stay on screen after OOPS!")
         Assert.Equal(before, File.ReadAllText("settings.xml"))
         main.Close()
     End Sub
