@@ -52,14 +52,10 @@ Public Class frmOptions
             writer.Close()
 
         Catch ex As InvalidCastException
-            Dim FmtEx As InvalidCastException
-            FmtEx = ex
             MessageBox.Show("Ping Time out & Timer Interval must be numeric.  Please check your entries.", "OOPS!", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         Catch ex As Exception
-            Dim GeneralEx As Exception
-            GeneralEx = ex
-            MessageBox.Show("Error: " & GeneralEx.Message, "General Exception Error")
+            MessageBox.Show("Error: " & ex.Message, "General Exception Error")
             Exit Sub
         End Try
 

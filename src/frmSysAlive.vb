@@ -31,7 +31,7 @@ Public Class frmSysAlive
     Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer.Tick
         Dim counter As Integer = 0
         Dim ipAddress As String
-        Dim pingReply As String
+        Dim pingReply As Boolean
         Dim deadSendMessage As New classDeadEmail
         Dim aliveSendMessage As New classAliveEmail
         Dim top As Integer = ipListBox.Items.Count() - 1
