@@ -3,31 +3,31 @@ Imports Microsoft.VisualBasic
 
 Public Class frmAddRemoveHost
 
-    Private writeSettings As System.IO.StreamWriter
-    Private readSettings As System.IO.StreamReader
+    Private writeHosts As System.IO.StreamWriter
+    Private readHosts As System.IO.StreamReader
 
-    Private Sub frmRemoveHost_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddRemoveHost_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If System.IO.File.Exists(frmSysAlive.hostsFile) = False Then
             ipListBox.Items.Add("127.0.0.1")
         Else
-            readSettings = New System.IO.StreamReader(frmSysAlive.hostsFile)
+            readHosts = New System.IO.StreamReader(frmSysAlive.hostsFile)
             ' Peek gives -1 at end of file; blank lines still become entries.
-            While readSettings.Peek > -1
-                ipListBox.Items.Add(readSettings.ReadLine)
+            While readHosts.Peek > -1
+                ipListBox.Items.Add(readHosts.ReadLine)
             End While
-            readSettings.Close()
+            readHosts.Close()
         End If
     End Sub
     Private Sub doneButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles quitButton.Click
         ' This constructor overwrites the file, so it ends up holding exactly the listed hosts; an
         ' empty list leaves it empty.
-        writeSettings = New System.IO.StreamWriter(frmSysAlive.hostsFile)
+        writeHosts = New System.IO.StreamWriter(frmSysAlive.hostsFile)
         For i As Integer = 0 To ipListBox.Items.Count - 1
-            writeSettings.WriteLine(ipListBox.Items.Item(i))
+            writeHosts.WriteLine(ipListBox.Items.Item(i))
         Next
         ' Closing flushes the file before the main window rereads it, so the reload sees every
         ' line just written.
-        writeSettings.Close()
+        writeHosts.Close()
         frmSysAlive.ipListBox.Items.Clear()
         frmSysAlive.OpenHostsFile()
 
@@ -35,10 +35,10 @@ Public Class frmAddRemoveHost
     End Sub
 
     Private Sub removeButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles removeButton.Click
-        Dim nametoremove As Integer = ipListBox.SelectedIndex
+        Dim indexToRemove As Integer = ipListBox.SelectedIndex
         ' SelectedIndex is -1 with no selection, so Remove then does nothing.
-        If nametoremove >= 0 Then
-            ipListBox.Items.RemoveAt(nametoremove)
+        If indexToRemove >= 0 Then
+            ipListBox.Items.RemoveAt(indexToRemove)
         End If
         ipListBox.Refresh()
         If ipListBox.Items.Count > 0 Then

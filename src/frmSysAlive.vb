@@ -13,8 +13,8 @@ Public Class frmSysAlive
     Public ReadOnly settingsFile As String = "settings.xml"
     Public ReadOnly hostsFile As String = "hosts.txt"
     Private deadPingCountInteger() As Integer = {}
-    Private writeSettings As StreamWriter
-    Private readSettings As StreamReader
+    Private writeHosts As StreamWriter
+    Private readHosts As StreamReader
 
     Public Sub New()
         MyBase.New()
@@ -173,12 +173,12 @@ Public Class frmSysAlive
         addRemoveHostWindow.ShowDialog()
     End Sub
     Public Sub SaveHostsFile()
-        writeSettings = New StreamWriter(hostsFile)
+        writeHosts = New StreamWriter(hostsFile)
         Dim counter As Integer
         For counter = 0 To ipListBox.Items.Count() - 1
-            writeSettings.WriteLine(ipListBox.Items(counter))
+            writeHosts.WriteLine(ipListBox.Items(counter))
         Next
-        writeSettings.Close()
+        writeHosts.Close()
     End Sub
     Public Sub OpenHostsFile()
         If Not (File.Exists(hostsFile)) Then
@@ -186,12 +186,12 @@ Public Class frmSysAlive
             ' SaveHostsFile.
             ipListBox.Items.Add("127.0.0.1")
         Else
-            readSettings = New StreamReader(hostsFile)
+            readHosts = New StreamReader(hostsFile)
             ' Every line, blank ones too, becomes a host entry.
-            Do While readSettings.Peek > -1
-                ipListBox.Items.Add(readSettings.ReadLine)
+            Do While readHosts.Peek > -1
+                ipListBox.Items.Add(readHosts.ReadLine)
             Loop
-            readSettings.Close()
+            readHosts.Close()
         End If
         ' ReDim without Preserve zeroes every failure count; the array must match the list's
         ' length.
